@@ -1,0 +1,131 @@
+Friend Module ModuleExif
+
+	Public Function ExifSatueibi(ByVal FileName As String) As String
+
+		Dim ret As String = ""
+
+        '-- ファイルの存在を確認
+        If Not System.IO.File.Exists(FileName) Then
+            Return (ret)
+        End If
+		'-- ファイルのロードの確認とBitmapオブジェクトの生成
+		Dim exifBmp As New System.Drawing.Bitmap(FileName)
+
+
+		Dim pi As System.Drawing.Imaging.PropertyItem
+		For Each pi In exifBmp.PropertyItems
+
+            ' Tag 36867 is the EXIF original capture date, ASCII type 2, formatted yyyy:MM:dd
+            ' HH:mm:ss and null-terminated.
+            If pi.Id = 36867 And pi.Type = 2 Then
+
+                ret = DateTime.ParseExact(System.Text.Encoding.ASCII.GetString(pi.Value).Trim(vbNullChar), _
+                                    "yyyy:MM:dd HH:mm:ss", Nothing)
+
+            End If
+		Next pi
+        exifBmp.Dispose()
+
+        Return ret
+	End Function
+
+	Public Function ExifKeido(ByVal FileName As String) As String
+		'Exifの経度を十進数で返す
+		Dim pi As System.Drawing.Imaging.PropertyItem
+
+
+		' Stays "0" when the file is missing or carries no longitude tag.
+		Dim ret As String = "0"
+
+		'-- ファイルの存在を確認
+		If Not System.IO.File.Exists(FileName) Then
+			Return (ret)
+		End If
+
+		Dim exifBmp As New System.Drawing.Bitmap(FileName)
+
+		For Each pi In exifBmp.PropertyItems
+			' GPS tag 4 is longitude; type 5 means rationals for degrees, minutes and seconds.
+			If pi.Id = 4 And pi.Type = 5 Then
+				ret = GetExifPos(pi.Value).ToString
+			End If
+		Next pi
+		exifBmp.Dispose()
+
+		Return ret
+	End Function
+
+	Public Function ExifIdo(ByVal Filename As String) As String
+		'Exifの緯度を十進数で返す
+		Dim pi As System.Drawing.Imaging.PropertyItem
+
+		Dim ret As String = "0"
+
+		'-- ファイルの存在を確認
+		If Not System.IO.File.Exists(Filename) Then
+			Return (ret)
+		End If
+
+		Dim exifBmp As New System.Drawing.Bitmap(Filename)
+
+		For Each pi In exifBmp.PropertyItems
+			' GPS tag 2 is latitude, decoded like the longitude.
+			If pi.Id = 2 And pi.Type = 5 Then
+				ret = GetExifPos(pi.Value).ToString
+			End If
+		Next pi
+		exifBmp.Dispose()
+
+		Return ret
+	End Function
+
+	''' <summary>
+	''' Pos holds three 8-byte rationals, each a little-endian numerator then denominator, so it
+	''' needs at least 24 bytes. Example: 35/1, 40/1, 3000/100 gives 35 + 40/60 + 30/3600 = 35.675.
+	''' </summary>
+	Private Function GetExifPos(ByVal Pos() As Byte) As Double
+		Dim ret As Double
+		Dim DoubeLnt As Double
+		Dim PosSum As Double
+		Dim Jikan As Double
+		Dim Jikan2 As Double
+		Dim Byou As Double
+		Dim Byou2 As Double
+
+		'度の計算
+		PosSum = CDbl(Pos(0)) + CDbl(Pos(1) * &H100) + CDbl(Pos(2) * &H10000) + CDbl(Pos(3) * &H1000000)
+		DoubeLnt = CDbl(Pos(4))
+		DoubeLnt = DoubeLnt + CDbl(Pos(5) * &H100)
+		DoubeLnt = DoubeLnt + CDbl(Pos(6) * &H10000)
+		DoubeLnt = DoubeLnt + CDbl(Pos(7) * &H1000000)
+		ret = PosSum / DoubeLnt
+
+		'分の計算
+		Jikan = CDbl(Pos(8))
+		Jikan = Jikan + CDbl(Pos(9) * &H100)
+		Jikan = Jikan + CDbl(Pos(10) * &H10000)
+		Jikan = Jikan + CDbl(Pos(11) * &H1000000)
+		Jikan2 = CDbl(Pos(12))
+		Jikan2 = Jikan2 + CDbl(Pos(13) * &H100)
+		Jikan2 = Jikan2 + CDbl(Pos(14) * &H10000)
+		Jikan2 = Jikan2 + CDbl(Pos(15) * &H1000000)
+
+		Jikan = Jikan / Jikan2 / 60
+		'秒の計算
+		Byou = CDbl(Pos(16))
+		Byou = Byou + CDbl(Pos(17) * &H100)
+		Byou = Byou + CDbl(Pos(18) * &H10000)
+		Byou = Byou + CDbl(Pos(19) * &H1000000)
+		Byou2 = CDbl(Pos(20))
+		Byou2 = Byou2 + CDbl(Pos(21) * &H100)
+		Byou2 = Byou2 + CDbl(Pos(22) * &H10000)
+		Byou2 = Byou2 + CDbl(Pos(23) * &H1000000)
+
+		Byou = Byou / Byou2 / 3600
+
+		ret = ret + Jikan + Byou
+
+		Return ret
+	End Function
+
+End Module
