@@ -93,7 +93,8 @@ Public Class FrmMainTests
 
     <Fact>
     Public Sub ChosenImageShowsItsPositionAndSizeAndGetsAWorldFile()
-        ' Mono's dialog hangs in a folder that is gone, such as the last one it showed.
+        ' Mono's dialog would open in the folder it last showed, or in ~/Desktop, and stop at a
+        ' message box where that folder is gone; a user would browse to the photo's folder.
         Main.OpenFileDialog1.InitialDirectory = Folder
         Choose("", Copy("gps.jpg"), "Open", Sub() Main.btnSansyo.PerformClick())
 
