@@ -26,7 +26,7 @@ Public Class FrmMainTests
 
     Private Function Copy(image As String, Optional name As String = Nothing) As String
         Dim target As String = Path.Combine(Folder, If(name, image))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", image), target)
+        File.Copy(ModuleExifTests.Data(image), target)
         Return target
     End Function
 

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class ModuleExifTests
 
-    Private Shared Function Data(image As String) As String
+    Friend Shared Function Data(image As String) As String
         Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", image)
     End Function
 
