@@ -17,10 +17,12 @@ Friend Module ModuleExif
 
             ' Tag 36867 is the EXIF original capture date, ASCII type 2, formatted yyyy:MM:dd
             ' HH:mm:ss and null-terminated.
+            ' A camera whose clock was never set writes zeros or blanks, which leave ret empty.
             If pi.Id = 36867 And pi.Type = 2 Then
 
-                ret = DateTime.ParseExact(System.Text.Encoding.ASCII.GetString(pi.Value).Trim(vbNullChar), _
-                                    "yyyy:MM:dd HH:mm:ss", Nothing)
+                Dim Satueibi As DateTime
+                If DateTime.TryParseExact(System.Text.Encoding.ASCII.GetString(pi.Value).Trim(vbNullChar), _
+                                    "yyyy:MM:dd HH:mm:ss", Nothing, Globalization.DateTimeStyles.None, Satueibi) Then ret = Satueibi
 
             End If
 		Next pi
@@ -43,14 +45,18 @@ Friend Module ModuleExif
 		End If
 
 		Dim exifBmp As New System.Drawing.Bitmap(FileName)
+		Dim Seikei As Boolean = False
 
 		For Each pi In exifBmp.PropertyItems
+			' GPS tag 3 is the longitude reference; "W" makes the longitude negative.
+			If pi.Id = 3 And pi.Type = 2 Then Seikei = System.Text.Encoding.ASCII.GetString(pi.Value).StartsWith("W")
 			' GPS tag 4 is longitude; type 5 means rationals for degrees, minutes and seconds.
 			If pi.Id = 4 And pi.Type = 5 Then
 				ret = GetExifPos(pi.Value).ToString
 			End If
 		Next pi
 		exifBmp.Dispose()
+		If Seikei Then ret = (-CDbl(ret)).ToString
 
 		Return ret
 	End Function
@@ -67,14 +73,18 @@ Friend Module ModuleExif
 		End If
 
 		Dim exifBmp As New System.Drawing.Bitmap(Filename)
+		Dim Nani As Boolean = False
 
 		For Each pi In exifBmp.PropertyItems
+			' GPS tag 1 is the latitude reference; "S" makes the latitude negative.
+			If pi.Id = 1 And pi.Type = 2 Then Nani = System.Text.Encoding.ASCII.GetString(pi.Value).StartsWith("S")
 			' GPS tag 2 is latitude, decoded like the longitude.
 			If pi.Id = 2 And pi.Type = 5 Then
 				ret = GetExifPos(pi.Value).ToString
 			End If
 		Next pi
 		exifBmp.Dispose()
+		If Nani Then ret = (-CDbl(ret)).ToString
 
 		Return ret
 	End Function

@@ -178,7 +178,7 @@ Partial Friend Class frmMain
 
         If ckTateyokoHirituHoji.Checked Then
             '比率計算で高さ決定
-            txtSH.Text = txtSW.Text * (txtTakasa.Text / txtHaba.Text)
+            If IsNumeric(txtSW.Text) Then txtSH.Text = txtSW.Text * (txtTakasa.Text / txtHaba.Text)
             txtSH.Enabled = False
             KitenItiKeisan()
         End If
@@ -188,7 +188,7 @@ Partial Friend Class frmMain
     Sub KitenItiKeisan()
         '       ＳＵＢ JGW用起点からの幅・高さの緯度・経度計算
         '      ********************************************** 
-        If Not txtSW.Text = "" AndAlso Not txtSH.Text = "" Then
+        If IsNumeric(txtSW.Text) AndAlso IsNumeric(txtSH.Text) Then
 
             sw = CDbl(txtSW.Text)                  'セル幅  （度）
             sh = CDbl(txtSH.Text)                  'セル高　（度)
@@ -202,8 +202,8 @@ Partial Friend Class frmMain
 
                 ' 6378137 is the WGS84 equatorial radius in metres. Dividing by k4 widens the
                 ' longitude span away from the equator: at latitude 60, k4 is 0.5, so sw doubles.
-                sw = Math.Atan(CDbl(txtSW.Text) / 6378137 * 180 / Math.PI) / k4
-                sh = Math.Atan(CDbl(txtSH.Text) / 6378137 * 180 / Math.PI)
+                sw = Math.Atan(CDbl(txtSW.Text) / 6378137) * 180 / Math.PI / k4
+                sh = Math.Atan(CDbl(txtSH.Text) / 6378137) * 180 / Math.PI
 
             End If
 
@@ -242,7 +242,7 @@ Partial Friend Class frmMain
     Private Sub txtSW_TextChanged(sender As Object, e As EventArgs) Handles txtSW.TextChanged
         '       ＥＶＥＮＴ テキストＳＷ値変更時
         '      ********************************************** 
-        If txtSW.Text = "" Then Exit Sub
+        If Not IsNumeric(txtSW.Text) Then Exit Sub
 
         If ckTateyokoHirituHoji.Checked Then
             txtSH.Text = txtSW.Text * (txtTakasa.Text / txtHaba.Text)
@@ -300,6 +300,8 @@ Partial Friend Class frmMain
 
     Private Sub txtIdo_TextChanged(sender As Object, e As EventArgs) Handles txtIdo.TextChanged
         If IsNumeric(txtIdo.Text) Then Ido = txtIdo.Text
+        ' The width correction depends on the latitude.
+        KitenItiKeisan()
     End Sub
 
     Private Sub btnQGIScopy_Click(sender As Object, e As EventArgs) Handles btnQGIScopy.Click

@@ -151,11 +151,14 @@ Public Class FrmMainTests
     <Fact>
     Public Sub HeightFollowsTheWidthUnlessTheRatioIsFreed()
         Drop(Copy("gps.jpg"))
+        ' A size typed from its decimal point is no number yet; nothing is worked out from it.
+        Main.txtSW.Text = "."
         Main.txtSW.Text = "400"
         Assert.Equal("300", Main.txtSH.Text)
 
         Main.ckTateyokoHirituHoji.Checked = False
         Assert.True(Main.txtSH.Enabled)
+        Main.txtSH.Text = "."
         Main.txtSH.Text = "100"
         Main.btnUwagaki.PerformClick()
 
@@ -192,6 +195,8 @@ Public Class FrmMainTests
         Main.btnUwagaki.PerformClick()
 
         Dim w As Double() = WorldFile("gps.jgw")
+        ' The width is corrected for the typed latitude.
+        Assert.Equal(Degrees(200) / CosLatitude(36.25) / 80, w(0), w(0) * 0.00001)
         Assert.Equal(140.5, w(4) + w(0) * 40, 9)
         Assert.Equal(36.25, w(5) + w(3) * 30, 9)
     End Sub

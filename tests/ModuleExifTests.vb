@@ -21,4 +21,18 @@ Public Class ModuleExifTests
         Assert.Equal(139.7, CDbl(ModuleExif.ExifKeido(Data("rational.jpg"))), 9)
     End Sub
 
+    <Fact>
+    Public Sub WesternLongitudeAndSouthernLatitudeAreNegative()
+        ' southwest.jpg is gps.jpg with the references W and S.
+        Assert.Equal(-139.7, CDbl(ModuleExif.ExifKeido(Data("southwest.jpg"))), 9)
+        Assert.Equal(-35.675, CDbl(ModuleExif.ExifIdo(Data("southwest.jpg"))), 9)
+    End Sub
+
+    <Fact>
+    Public Sub CaptureDateIsReadAndEmptyWhereTheCameraClockWasNeverSet()
+        Assert.Equal(#5/6/2024 7:08:09 AM#, CDate(ModuleExif.ExifSatueibi(Data("gps.jpg"))))
+        ' nogps.jpg carries the capture date 0000:00:00 00:00:00.
+        Assert.Equal("", ModuleExif.ExifSatueibi(Data("nogps.jpg")))
+    End Sub
+
 End Class
