@@ -94,8 +94,10 @@ Public Class FrmMainTests
     <Fact>
     Public Sub ChosenImageShowsItsPositionAndSizeAndGetsAWorldFile()
         ' Mono's dialog would open in the folder it last showed, or in ~/Desktop, and stop at a
-        ' message box where that folder is gone; a user would browse to the photo's folder.
-        Main.OpenFileDialog1.InitialDirectory = Folder
+        ' message box where that folder is gone. It opens in an empty folder, as a listed image
+        ' starts a thumbnail thread that deadlocks with an Open click that comes too soon; the
+        ' photo's path is typed.
+        Main.OpenFileDialog1.InitialDirectory = Directory.CreateDirectory(Path.Combine(Folder, "empty")).FullName
         Choose("", Copy("gps.jpg"), "Open", Sub() Main.btnSansyo.PerformClick())
 
         Dim shown As Date = Now.AddSeconds(10)
@@ -125,6 +127,9 @@ Public Class FrmMainTests
             Copy("gps.jpg", "p" & i & ".jpg")
         Next
         Main.ckFolderSyori.Checked = True
+        ' Mono's PictureBox.LoadAsync throws while the previous file is still loading, and the batch
+        ' loads one file after another: loading synchronously keeps that race out of the test.
+        Main.pbxGazou.WaitOnLoad = True
 
         Assert.Equal(messages, Answering("MessageBoxForm", Sub(box) box.DialogResult = answer,
                                          Sub() Drop(Path.Combine(Folder, "p" & jpgs & ".jpg"))))
