@@ -54,7 +54,7 @@ Partial Class frmMain
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.txtKeido = New System.Windows.Forms.TextBox()
         Me.txtIdo = New System.Windows.Forms.TextBox()
-        Me.LabelKdo = New System.Windows.Forms.Label()
+        Me.LabelKeido = New System.Windows.Forms.Label()
         Me.LabelIdo = New System.Windows.Forms.Label()
         Me.btnQGIScopy = New System.Windows.Forms.Button()
         Me.ckKeiido = New System.Windows.Forms.CheckBox()
@@ -327,14 +327,14 @@ Partial Class frmMain
         Me.txtIdo.Size = New System.Drawing.Size(100, 19)
         Me.txtIdo.TabIndex = 120
         '
-        'LabelKdo
+        'LabelKeido
         '
-        Me.LabelKdo.AutoSize = True
-        Me.LabelKdo.Location = New System.Drawing.Point(23, 293)
-        Me.LabelKdo.Name = "LabelKdo"
-        Me.LabelKdo.Size = New System.Drawing.Size(29, 12)
-        Me.LabelKdo.TabIndex = 121
-        Me.LabelKdo.Text = "経度"
+        Me.LabelKeido.AutoSize = True
+        Me.LabelKeido.Location = New System.Drawing.Point(23, 293)
+        Me.LabelKeido.Name = "LabelKeido"
+        Me.LabelKeido.Size = New System.Drawing.Size(29, 12)
+        Me.LabelKeido.TabIndex = 121
+        Me.LabelKeido.Text = "経度"
         '
         'LabelIdo
         '
@@ -430,7 +430,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.txtSH)
         Me.Controls.Add(Me.btnQGIScopy)
         Me.Controls.Add(Me.LabelIdo)
-        Me.Controls.Add(Me.LabelKdo)
+        Me.Controls.Add(Me.LabelKeido)
         Me.Controls.Add(Me.ckFolderSyori)
         Me.Controls.Add(Me.ckTateyokoHirituHoji)
         Me.Controls.Add(Me.btnSyuturyoku)
@@ -497,7 +497,7 @@ Partial Class frmMain
     Friend WithEvents ToolTip1 As ToolTip
     Friend WithEvents txtKeido As TextBox
     Friend WithEvents txtIdo As TextBox
-    Friend WithEvents LabelKdo As Label
+    Friend WithEvents LabelKeido As Label
     Friend WithEvents LabelIdo As Label
     Friend WithEvents btnQGIScopy As Button
     Friend WithEvents ckKeiido As CheckBox

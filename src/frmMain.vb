@@ -24,7 +24,7 @@ Partial Friend Class frmMain
     End Sub
 
 
-    Private Sub pbxGazouu_DragEnter(sender As Object, e As DragEventArgs) Handles pbxGazou.DragEnter
+    Private Sub pbxGazou_DragEnter(sender As Object, e As DragEventArgs) Handles pbxGazou.DragEnter
         '       ＥＶＥＮＴ パタンのドロップ入りた Drag 時
         '      ********************************************** 
         '
@@ -123,7 +123,7 @@ Partial Friend Class frmMain
     ''' <summary>
     ''' Returns Nothing when no installed encoder has this MIME type.
     ''' </summary>
-    Private Shared Function GetEncoderInfo(ByRef mineType As String) As System.Drawing.Imaging.ImageCodecInfo
+    Private Shared Function GetEncoderInfo(ByRef mimeType As String) As System.Drawing.Imaging.ImageCodecInfo
 
         '       ＦＵＮＣ JPEG のレンコーダー取得
         '      ********************************************** 
@@ -133,7 +133,7 @@ Partial Friend Class frmMain
             System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
         Dim enc As System.Drawing.Imaging.ImageCodecInfo
         For Each enc In encs
-            If enc.MimeType = mineType Then
+            If enc.MimeType = mimeType Then
                 Return enc
             End If
         Next
@@ -195,14 +195,15 @@ Partial Friend Class frmMain
 
             If ckKeiido.Checked Then
                 '判定比率
-                Dim k4 As Double = Math.Cos((Ido * Math.PI) / 180)
+                Dim IdoHiritu As Double = Math.Cos((Ido * Math.PI) / 180)
                 ' When the plane option is off, no latitude correction is applied.
-                If Not ckHeimenRiyo.Checked Then k4 = 1
+                If Not ckHeimenRiyo.Checked Then IdoHiritu = 1
 
 
-                ' 6378137 is the WGS84 equatorial radius in metres. Dividing by k4 widens the
-                ' longitude span away from the equator: at latitude 60, k4 is 0.5, so sw doubles.
-                sw = Math.Atan(CDbl(txtSW.Text) / 6378137) * 180 / Math.PI / k4
+                ' 6378137 is the WGS84 equatorial radius in metres. Dividing by IdoHiritu widens
+                ' the longitude span away from the equator: at latitude 60, IdoHiritu is 0.5, so sw
+                ' doubles.
+                sw = Math.Atan(CDbl(txtSW.Text) / 6378137) * 180 / Math.PI / IdoHiritu
                 sh = Math.Atan(CDbl(txtSH.Text) / 6378137) * 180 / Math.PI
 
             End If
@@ -307,13 +308,13 @@ Partial Friend Class frmMain
     Private Sub btnQGIScopy_Click(sender As Object, e As EventArgs) Handles btnQGIScopy.Click
         'QGISからコピーした座標データを貼り付ける
         If My.Computer.Clipboard.GetText.Contains(",") Then
-            Dim KIDO() As String = My.Computer.Clipboard.GetText.Split(CChar(","))     'キーボードコピーを配列へ
+            Dim Zahyou() As String = My.Computer.Clipboard.GetText.Split(CChar(","))     'キーボードコピーを配列へ
 
             Dim num As Double
-            If Double.TryParse(KIDO(0), num) Then
+            If Double.TryParse(Zahyou(0), num) Then
                 txtKeido.Text = num
             End If
-            If Double.TryParse(KIDO(1), num) Then
+            If Double.TryParse(Zahyou(1), num) Then
                 txtIdo.Text = num
             End If
 
@@ -324,10 +325,10 @@ Partial Friend Class frmMain
         '       ＥＶＥＮＴ 座標系をXYから緯経度に切り替えられた時
         '      ********************************************** 
         If ckKeiido.Checked Then
-            LabelKdo.Text = "経度"
+            LabelKeido.Text = "経度"
             LabelIdo.Text = "緯度"
         Else
-            LabelKdo.Text = "  X"
+            LabelKeido.Text = "  X"
             LabelIdo.Text = "  Y"
         End If
         KitenItiKeisan()

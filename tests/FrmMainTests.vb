@@ -176,7 +176,7 @@ Public Class FrmMainTests
     Public Sub PlaneCoordinatesAreMetresAndTheWidthCorrectionCanBeTurnedOff()
         Drop(Copy("gps.jpg"))
         Main.ckKeiido.Checked = False
-        Assert.Equal({"  X", "  Y"}, {Main.LabelKdo.Text, Main.LabelIdo.Text})
+        Assert.Equal({"  X", "  Y"}, {Main.LabelKeido.Text, Main.LabelIdo.Text})
         Main.txtKeido.Text = "1000"
         Main.txtIdo.Text = "2000"
         Main.btnUwagaki.PerformClick()
@@ -186,7 +186,7 @@ Public Class FrmMainTests
         Main.txtIdo.Text = "35.675"
         Main.ckHeimenRiyo.Checked = False
         Main.btnUwagaki.PerformClick()
-        Assert.Equal({"経度", "緯度"}, {Main.LabelKdo.Text, Main.LabelIdo.Text})
+        Assert.Equal({"経度", "緯度"}, {Main.LabelKeido.Text, Main.LabelIdo.Text})
         Assert.Equal(Degrees(200) / 80, WorldFile("gps.jgw")(0), Degrees(200) / 80 * 0.00001)
     End Sub
 
