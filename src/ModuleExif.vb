@@ -73,18 +73,18 @@ Friend Module ModuleExif
 		End If
 
 		Dim exifBmp As New System.Drawing.Bitmap(Filename)
-		Dim Nani As Boolean = False
+		Dim Minami As Boolean = False
 
 		For Each pi In exifBmp.PropertyItems
 			' GPS tag 1 is the latitude reference; "S" makes the latitude negative.
-			If pi.Id = 1 And pi.Type = 2 Then Nani = System.Text.Encoding.ASCII.GetString(pi.Value).StartsWith("S")
+			If pi.Id = 1 And pi.Type = 2 Then Minami = System.Text.Encoding.ASCII.GetString(pi.Value).StartsWith("S")
 			' GPS tag 2 is latitude, decoded like the longitude.
 			If pi.Id = 2 And pi.Type = 5 Then
 				ret = GetExifPos(pi.Value).ToString
 			End If
 		Next pi
 		exifBmp.Dispose()
-		If Nani Then ret = (-CDbl(ret)).ToString
+		If Minami Then ret = (-CDbl(ret)).ToString
 
 		Return ret
 	End Function
@@ -95,32 +95,32 @@ Friend Module ModuleExif
 	''' </summary>
 	Private Function GetExifPos(ByVal Pos() As Byte) As Double
 		Dim ret As Double
-		Dim DoubeLnt As Double
-		Dim PosSum As Double
-		Dim Jikan As Double
-		Dim Jikan2 As Double
+		Dim Dosu2 As Double
+		Dim Dosu As Double
+		Dim Fun As Double
+		Dim Fun2 As Double
 		Dim Byou As Double
 		Dim Byou2 As Double
 
 		'度の計算
-		PosSum = CDbl(Pos(0)) + CDbl(Pos(1) * &H100) + CDbl(Pos(2) * &H10000) + CDbl(Pos(3) * &H1000000)
-		DoubeLnt = CDbl(Pos(4))
-		DoubeLnt = DoubeLnt + CDbl(Pos(5) * &H100)
-		DoubeLnt = DoubeLnt + CDbl(Pos(6) * &H10000)
-		DoubeLnt = DoubeLnt + CDbl(Pos(7) * &H1000000)
-		ret = PosSum / DoubeLnt
+		Dosu = CDbl(Pos(0)) + CDbl(Pos(1) * &H100) + CDbl(Pos(2) * &H10000) + CDbl(Pos(3) * &H1000000)
+		Dosu2 = CDbl(Pos(4))
+		Dosu2 = Dosu2 + CDbl(Pos(5) * &H100)
+		Dosu2 = Dosu2 + CDbl(Pos(6) * &H10000)
+		Dosu2 = Dosu2 + CDbl(Pos(7) * &H1000000)
+		ret = Dosu / Dosu2
 
 		'分の計算
-		Jikan = CDbl(Pos(8))
-		Jikan = Jikan + CDbl(Pos(9) * &H100)
-		Jikan = Jikan + CDbl(Pos(10) * &H10000)
-		Jikan = Jikan + CDbl(Pos(11) * &H1000000)
-		Jikan2 = CDbl(Pos(12))
-		Jikan2 = Jikan2 + CDbl(Pos(13) * &H100)
-		Jikan2 = Jikan2 + CDbl(Pos(14) * &H10000)
-		Jikan2 = Jikan2 + CDbl(Pos(15) * &H1000000)
+		Fun = CDbl(Pos(8))
+		Fun = Fun + CDbl(Pos(9) * &H100)
+		Fun = Fun + CDbl(Pos(10) * &H10000)
+		Fun = Fun + CDbl(Pos(11) * &H1000000)
+		Fun2 = CDbl(Pos(12))
+		Fun2 = Fun2 + CDbl(Pos(13) * &H100)
+		Fun2 = Fun2 + CDbl(Pos(14) * &H10000)
+		Fun2 = Fun2 + CDbl(Pos(15) * &H1000000)
 
-		Jikan = Jikan / Jikan2 / 60
+		Fun = Fun / Fun2 / 60
 		'秒の計算
 		Byou = CDbl(Pos(16))
 		Byou = Byou + CDbl(Pos(17) * &H100)
@@ -133,7 +133,7 @@ Friend Module ModuleExif
 
 		Byou = Byou / Byou2 / 3600
 
-		ret = ret + Jikan + Byou
+		ret = ret + Fun + Byou
 
 		Return ret
 	End Function
