@@ -78,9 +78,6 @@ Partial Friend Class frmMain
 
         End If
 
-        If OpenFileDialog1.FileName = "" Then
-        End If
-
     End Sub
 
     Sub GazouLoad(ByVal FileName As String, ByRef PicBox As PictureBox)
@@ -308,7 +305,7 @@ Partial Friend Class frmMain
     Private Sub btnQGIScopy_Click(sender As Object, e As EventArgs) Handles btnQGIScopy.Click
         'QGISからコピーした座標データを貼り付ける
         If My.Computer.Clipboard.GetText.Contains(",") Then
-            Dim Zahyou() As String = My.Computer.Clipboard.GetText.Split(CChar(","))     'キーボードコピーを配列へ
+            Dim Zahyou() As String = My.Computer.Clipboard.GetText.Split(","c)     'キーボードコピーを配列へ
 
             Dim num As Double
             If Double.TryParse(Zahyou(0), num) Then
